@@ -49,11 +49,13 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Couldn't check for new version," + vbCrLf + _
                             "possibly your Internet connection isn't active.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            pbrPercent.Visible = False
+            btnCheck.Visible = True
         End Try
     End Function
     Private Sub btnCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheck.Click
         Dim NewVersion As String
-        Dim x, y, tmp As Integer
+        Dim x, y As Double, tmp As Integer
         Dim sHTML As String = DownloadChunks(Nvidia, pbrPercent)
         txtHTML.Text = sHTML
         Dim wvDriver As String
