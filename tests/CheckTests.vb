@@ -30,19 +30,14 @@ Public Class CheckTests
     End Sub
 
     <Fact>
-    Public Sub SameVersionHasNothingNew()
-        Check("Windows XP/2000", True, "93.71", "96.89", "96.89", "96.89", "96.89")
-        Assert.Equal("No new drivers available...", Assert.Single(Shown))
-    End Sub
-
-    <Fact>
     Public Sub InstalledNewerIsBeta()
         Check("Windows XP/2000", True, "93.61", "96.89", "96.89", "96.89", "96.89")
         Assert.Equal("Your BETA drivers are more recent than the latest WHQL Certified drivers.", Assert.Single(Shown))
     End Sub
 
+    ' The chosen system reads its own key's version, here the same as the installed one.
     <Fact>
-    Public Sub EachSystemReadsItsOwnKey()
+    Public Sub SameVersionUnderOwnKeyHasNothingNew()
         Check("Windows Vista x64", True, "96.89", "96.89", "96.89", "96.89", "93.71")
         Assert.Equal("No new drivers available...", Assert.Single(Shown))
     End Sub
