@@ -57,6 +57,7 @@ Public Class Form1
         Dim NewVersion As String
         Dim x, y As Double, tmp As Integer
         Dim sHTML As String = DownloadChunks(Nvidia, pbrPercent)
+        If sHTML Is Nothing Then Exit Sub
         txtHTML.Text = sHTML
         Dim wvDriver As String
         Dim pos As Integer
@@ -79,6 +80,9 @@ Public Class Form1
             Case "Windows Vista x64"
                 wvDriver = "winvista_x64_"
                 tmp = 12
+            Case Else
+                MessageBox.Show("Please select an operating System.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
         End Select
 
         ' LCase keeps the length, so a position found in the lowered copy also indexes the
@@ -94,10 +98,8 @@ Public Class Form1
                             "if this problem keeps occuring, check the Nvidia Forceware checker site.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        x = NewVersion.Replace(".", ",")
-        y = Version.Replace(".", ",")
-        x = NewVersion
-        y = Version
+        x = Double.Parse(NewVersion, Globalization.CultureInfo.InvariantCulture)
+        y = Double.Parse(Version, Globalization.CultureInfo.InvariantCulture)
         If NewVersion = Version Then
             'No Drivers Available
             MessageBox.Show("No new drivers available...", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -29,9 +29,16 @@ Public Class CheckTests
         Assert.True(MainFormHolder.instForm3.btnCheck.Visible)
     End Sub
 
+    ' Under a culture whose decimal mark is a comma, the dotted versions still compare as numbers.
     <Fact>
     Public Sub InstalledNewerIsBeta()
-        Check("Windows XP/2000", True, "93.61", "96.89", "96.89", "96.89", "96.89")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Check("Windows XP/2000", True, "93.61", "96.89", "96.89", "96.89", "96.89")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal("Your BETA drivers are more recent than the latest WHQL Certified drivers.", Assert.Single(Shown))
     End Sub
 
@@ -43,6 +50,12 @@ Public Class CheckTests
     End Sub
 
     <Fact>
+    Public Sub NoSystemChosenAsksForOne()
+        Check("(none)", True, "96.89", "96.89", "96.89", "96.89", "96.89")
+        Assert.Equal("Please select an operating System.", Shown.Last())
+    End Sub
+
+    <Fact>
     Public Sub PageWithoutKeyCannotBeSearched()
         Check("Windows XP/2000", True, "", "96.89", "96.89", "96.89", "96.89")
         Assert.StartsWith("Unable to search new version,", Assert.Single(Shown))
@@ -51,7 +64,7 @@ Public Class CheckTests
     <Fact>
     Public Sub UnreachableSiteIsReportedAndCheckComesBack()
         Dim main As Form1 = Check("Windows XP/2000", False, "96.89", "96.89", "96.89", "96.89", "96.89")
-        Assert.StartsWith("Couldn't check for new version,", Shown(0))
+        Assert.StartsWith("Couldn't check for new version,", Assert.Single(Shown))
         Assert.True(main.btnCheck.Visible)
         Assert.False(main.pbrPercent.Visible)
     End Sub
