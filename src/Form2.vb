@@ -40,7 +40,7 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' The file is overwritten with the bare item text and no line break, so Form2_Load reads back
+    ''' The file is overwritten with the box's bare text and no line break, so Form2_Load reads back
     ''' exactly that name.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -55,7 +55,7 @@ Public Class Form2
             swData = New System.IO.StreamWriter(settingLocation)
 
             'write data
-            swData.Write(OsComboBox.SelectedItem)
+            swData.Write(OsComboBox.Text)
 
             'close the file
             swData.Close()
@@ -66,7 +66,7 @@ Public Class Form2
             MainFormHolder.instForm3.btnCheck.Enabled = True
 
             'set the selected Operating system on the main form
-            MainFormHolder.instForm3.OS = OsComboBox.SelectedItem
+            MainFormHolder.instForm3.OS = OsComboBox.Text
 
             'close this form
             Me.Close()

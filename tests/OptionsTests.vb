@@ -19,6 +19,17 @@ Public Class OptionsTests
         Assert.True(options.IsDisposed)
     End Sub
 
+    ' A name typed into the box, not picked from its list, is what gets saved.
+    <Fact>
+    Public Sub SaveWritesTypedSystem()
+        Dim main As Form1 = StartMain("(none)", True)
+        Dim options As Form2 = OpenForm(Of Form2)()
+        options.OsComboBox.Text = "Windows 7"
+        options.btnSave.PerformClick()
+        Assert.Equal("Windows 7", IO.File.ReadAllText(SettingsPath))
+        Assert.Equal("Windows 7", main.OS)
+    End Sub
+
     <Fact>
     Public Sub SaveWithoutSystemAsksForOneAndWritesNothing()
         Dim options As Form2 = OpenOptions(StartMain("Windows XP/2000", True))
