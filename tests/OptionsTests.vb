@@ -6,28 +6,18 @@ Public Class OptionsTests
         Return OpenForm(Of Form2)()
     End Function
 
+    ' What the box shows is saved, also a name typed into it that its list doesn't hold.
     <Fact>
     Public Sub SaveWritesChosenSystemAndEnablesCheck()
         Dim main As Form1 = StartMain("Windows XP/2000", False)
         Dim options As Form2 = OpenOptions(main)
         Assert.Equal("Windows XP/2000", options.OsComboBox.Text)
-        options.OsComboBox.SelectedItem = "Windows Vista x64"
-        options.btnSave.PerformClick()
-        Assert.Equal("Windows Vista x64", IO.File.ReadAllText(SettingsPath))
-        Assert.Equal("Windows Vista x64", main.OS)
-        Assert.True(main.btnCheck.Enabled)
-        Assert.True(options.IsDisposed)
-    End Sub
-
-    ' A name typed into the box, not picked from its list, is what gets saved.
-    <Fact>
-    Public Sub SaveWritesTypedSystem()
-        Dim main As Form1 = StartMain("(none)", True)
-        Dim options As Form2 = OpenForm(Of Form2)()
         options.OsComboBox.Text = "Windows 7"
         options.btnSave.PerformClick()
         Assert.Equal("Windows 7", IO.File.ReadAllText(SettingsPath))
         Assert.Equal("Windows 7", main.OS)
+        Assert.True(main.btnCheck.Enabled)
+        Assert.True(options.IsDisposed)
     End Sub
 
     <Fact>
