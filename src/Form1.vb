@@ -125,7 +125,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        MainFormHolder.instForm3 = Me
+        MainFormHolder.instForm1 = Me
         Dim reader As System.IO.StreamReader
         Dim path As String = System.Windows.Forms.Application.StartupPath & "\settings.txt"
         reader = New System.IO.StreamReader(path)

@@ -63,10 +63,10 @@ Public Class Form2
 
 
             'let the user check the driver
-            MainFormHolder.instForm3.btnCheck.Enabled = True
+            MainFormHolder.instForm1.btnCheck.Enabled = True
 
             'set the selected Operating system on the main form
-            MainFormHolder.instForm3.OS = OsComboBox.Text
+            MainFormHolder.instForm1.OS = OsComboBox.Text
 
             'close this form
             Me.Close()

@@ -4,7 +4,7 @@
 Public Class MainFormHolder
 
     Private Shared m_instForm1 As Form1
-    Public Shared Property instForm3() As Form1
+    Public Shared Property instForm1() As Form1
         Get
             Return m_instForm1
         End Get

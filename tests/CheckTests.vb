@@ -25,8 +25,8 @@ Public Class CheckTests
         ' Mono 6.8 can't hand the driver's page to a browser and throws right after the message.
         Assert.True(handOff Is Nothing OrElse TypeOf handOff Is ComponentModel.Win32Exception, handOff?.ToString())
         Assert.Equal("New drivers available!", Assert.Single(Shown))
-        Assert.False(MainFormHolder.instForm3.pbrPercent.Visible)
-        Assert.True(MainFormHolder.instForm3.btnCheck.Visible)
+        Assert.False(MainFormHolder.instForm1.pbrPercent.Visible)
+        Assert.True(MainFormHolder.instForm1.btnCheck.Visible)
     End Sub
 
     ' Under a culture whose decimal mark is a comma, the dotted versions still compare as numbers.
