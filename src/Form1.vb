@@ -55,31 +55,31 @@ Public Class Form1
     End Function
     Private Sub btnCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheck.Click
         Dim NewVersion As String
-        Dim x, y As Double, tmp As Integer
+        Dim x, y As Double, versionOffset As Integer
         Dim sHTML As String = DownloadChunks(Nvidia, pbrPercent)
         If sHTML Is Nothing Then Exit Sub
         txtHTML.Text = sHTML
         Dim wvDriver As String
         Dim pos As Integer
 
-        ' OS must equal one of these strings exactly, and each tmp must stay one less than the
-        ' length of its key.
+        ' OS must equal one of these strings exactly, and each versionOffset must stay one less
+        ' than the length of its key.
         Select Case OS
             Case "Windows XP/2000"
                 wvDriver = "winxp_2k_"
-                tmp = 8
+                versionOffset = 8
             Case "Windows 95/98/ME"
                 wvDriver = "win9x_"
-                tmp = 5
+                versionOffset = 5
             Case "Windows XP x64"
                 wvDriver = "winxp64_"
-                tmp = 7
+                versionOffset = 7
             Case "Windows Vista x86"
                 wvDriver = "winvista_x86_"
-                tmp = 12
+                versionOffset = 12
             Case "Windows Vista x64"
                 wvDriver = "winvista_x64_"
-                tmp = 12
+                versionOffset = 12
             Case Else
                 MessageBox.Show("Please select an operating System.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
@@ -91,7 +91,7 @@ Public Class Form1
         If pos > 0 Then
             ' InStr gives a 1-based position and Substring takes a 0-based index, so adding one
             ' less than the key's length lands on the first character after the key.
-            pos = pos + tmp
+            pos = pos + versionOffset
             NewVersion = txtHTML.Text.Substring(pos, 5)
         Else
             MessageBox.Show("Unable to search new version," + vbCrLf + _
