@@ -31,7 +31,7 @@ Public Class Form1
             pProgress.Maximum = 60000 'As Drivers file grows also change this value.
             Dim sIn As System.IO.Stream = wReq.GetResponse().GetResponseStream
             Do
-                nBytesRead = sIn.Read(bBuffer, 0, 1000)
+                nBytesRead = sIn.Read(bBuffer, 0, bBuffer.Length)
                 ' Value must not exceed Maximum, so a page larger than the set maximum just keeps
                 ' the bar full.
                 If pProgress.Value + nBytesRead <= pProgress.Maximum Then
